@@ -9,7 +9,7 @@ Imports System.Web.Services.Protocols
 Imports System.Xml.Serialization
 
 
-<System.Web.Services.WebServiceBindingAttribute(Name:="MyWebServicesSoap", [Namespace]:="http://webservices.example/"),  _
+<System.Web.Services.WebServiceBindingAttribute(Name:="MyWebServicesSoap", [Namespace]:="http://services.example/"),  _
  System.ComponentModel.DesignerCategoryAttribute("code"),  _
  System.Diagnostics.DebuggerStepThroughAttribute()>  _
 Public Class MyWebServices
@@ -22,7 +22,7 @@ Public Class MyWebServices
         Me.Url = "http://localhost/MyWebServices/MyWebServices.asmx"
     End Sub
     
-    <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://webservices.example/HelloWorld", RequestNamespace:="http://webservices.example/", ResponseNamespace:="http://webservices.example/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+    <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://services.example/HelloWorld", RequestNamespace:="http://services.example/", ResponseNamespace:="http://services.example/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
     Public Function HelloWorld() As String
         ' New Object(-1) {} is an empty array with upper bound -1, because HelloWorld sends no
         ' parameters.
@@ -43,7 +43,7 @@ Public Class MyWebServices
     ''' The action and namespaces must match the service's definition, or the request is
     ''' rejected.
     ''' </summary>
-    <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://webservices.example/MyEOQ", RequestNamespace:="http://webservices.example/", ResponseNamespace:="http://webservices.example/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+    <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://services.example/MyEOQ", RequestNamespace:="http://services.example/", ResponseNamespace:="http://services.example/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
     Public Function MyEOQ(ByVal intDemand As Integer, ByVal intHC As Integer, ByVal intOC As Integer) As Decimal
         ' Invoke looks up the method by this name on this class, so the array must list the
         ' arguments in the declared parameter order.
