@@ -1,1 +1,2 @@
+<%-- Stand-in for the MyWebServices server: see MyWebServices.vb. --%>
 <%@ WebService Class="MyWebServices" %>
