@@ -31,10 +31,7 @@ Public Class FormTests
     <Fact>
     Public Sub ComputeEOQShowsTheEOQOfTheBoxes()
         Using frm As Form = ShownForm()
-            frm.Controls("txtDemand").Text = "1000"
-            frm.Controls("txtHC").Text = "5"
-            frm.Controls("txtOC").Text = "10"
-            CType(frm.Controls("btnEOQ"), Button).PerformClick()
+            ComputeEOQ(frm, "1000", "5", "10")
             Assert.Equal("63.2455532033676", frm.Controls("lblEOQ").Text)
         End Using
     End Sub
@@ -42,10 +39,15 @@ Public Class FormTests
     <Fact>
     Public Sub ComputeEOQWithAnEmptyBoxThrows()
         Using frm As Form = ShownForm()
-            frm.Controls("txtHC").Text = "5"
-            frm.Controls("txtOC").Text = "10"
-            Assert.Throws(Of InvalidCastException)(Sub() CType(frm.Controls("btnEOQ"), Button).PerformClick())
+            Assert.Throws(Of InvalidCastException)(Sub() ComputeEOQ(frm, "", "5", "10"))
         End Using
+    End Sub
+
+    Private Shared Sub ComputeEOQ(ByVal frm As Form, ByVal demand As String, ByVal hc As String, ByVal oc As String)
+        frm.Controls("txtDemand").Text = demand
+        frm.Controls("txtHC").Text = hc
+        frm.Controls("txtOC").Text = oc
+        CType(frm.Controls("btnEOQ"), Button).PerformClick()
     End Sub
 
 End Class
