@@ -18,7 +18,7 @@ if [ ${#missing[@]} -gt 0 ]; then
     DEBIAN_FRONTEND=noninteractive apt-get install -y "${missing[@]}"
 fi
 
-for project in */src/*.vbproj stubs/*/*.vbproj 003_*/example/*.vbproj tests/*.vbproj; do
+for project in */src/*.vbproj stubs/*/*.vbproj 003_*/example/*.vbproj; do
     dotnet build "$project"
 done
 
