@@ -37,9 +37,10 @@ Public Class FormTests
     End Sub
 
     <Fact>
-    Public Sub ComputeEOQWithAnEmptyBoxThrows()
+    Public Sub ComputeEOQWithAnEmptyBoxShowsTheConversionError()
         Using frm As Form = ShownForm()
-            Assert.Throws(Of InvalidCastException)(Sub() ComputeEOQ(frm, "", "5", "10"))
+            ComputeEOQ(frm, "", "5", "10")
+            Assert.Equal("Conversion from string """" to type 'Integer' is not valid.", frm.Controls("lblEOQ").Text)
         End Using
     End Sub
 
